@@ -5,14 +5,6 @@ Partial Public Class frmSepticMain
 
 #End Region
 
-    Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" _
-        (ByVal lpApplicationName As String, _
-         ByVal lpKeyName As String, _
-         ByVal lpDefault As String, _
-         ByVal lnReturnedString As String, _
-         ByVal nSize As Integer, _
-         ByVal lpFileName As String) As Integer
-
     Public Function sGetINI(ByVal sINIFile As String, ByVal sSection As String, ByVal sKey As String, ByVal sDefault As String) As String
         ' pass in the .ini file, Section name ([SECTION]), Key name, and
         ' default setting.  The value function will return to you will be returned
