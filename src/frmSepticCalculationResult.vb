@@ -116,7 +116,7 @@ Partial Public Class frmSepticCalculationResult
     ''' string must already hold at least nSize characters. The return value is the count copied,
     ''' without the terminating null, and the result is cut at that count.
     ''' </summary>
-    Public Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByRef lpApplicationName As String, ByRef lpKeyName As String, ByRef lpDefault As String, ByRef lnReturnedString As String, ByVal nSize As Int32, ByRef lpFileName As String) As Int32
+    Public Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lnReturnedString As String, ByVal nSize As Int32, ByVal lpFileName As String) As Int32
 
     Private m_strINIFile As String
     Private m_strDocPath As String
