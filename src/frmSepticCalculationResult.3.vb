@@ -11,6 +11,66 @@ Partial Public Class frmSepticCalculationResult
 
 #End Region
 
+#Region " Handles MyBase.Load "
+
+    Private Sub frmSepticCalculationResult_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'Show the inputs, the factors and the answer that objSepticSystem holds
+
+        lblDate.Text = lblDate.Text & " " & Format(Today, "MM/dd/yyyy")
+
+        ' Lines 1 to 6 are always shown; the rest only where they apply, in turn, and the labels
+        ' left over are blanked, which Save and Print skip.
+        Dim lines As New ArrayList
+        With objSepticSystem
+            lines.Add("Septic system type: " & .SystemName)
+            lines.Add("Accepted percent total nitrogen reduction: " & .AcceptedPctNitrateReduction & "%")
+            lines.Add("Vegetal uptake percent: " & .VegUptake & "%")
+            lines.Add("Assumed total nitrogen concentration: " & .AssumedTotNitrogen & " PPM")
+            lines.Add("Average days of use per " & LCase(.AvgDaysUseType) & ": " & .AvgDaysUse)
+            lines.Add("FdArea: " & .FdArea)
+            If desiredTask <> "Nitrate-Nitrogen Concentration" Then lines.Add("Total nitrogen standard to be met: " & .No3N & " PPM")
+            If desiredTask <> "Required Acreage" Then lines.Add("Acreage available for dilution: " & .AcresAvailable & " acres")
+            If .SquareFeet <> 0 Then lines.Add("Floor area: " & .SquareFeet & " square feet")
+            If .SquareFeetFlow <> 0 Then lines.Add("Gallons per square foot: " & .SquareFeetFlow)
+            If .People <> 0 Then lines.Add("Number of people: " & .People)
+            If .PeopleFlow <> 0 Then lines.Add("Gallons per person: " & .PeopleFlow)
+            If .Units <> 0 Then lines.Add("Number of " & unittype & ": " & .Units)
+            If .UnitsFlow <> 0 Then lines.Add("Gallons per " & unittype & ": " & .UnitsFlow)
+            If .DwellingUnits <> 0 Then lines.Add("Residential dwelling units: " & .DwellingUnits)
+
+            Dim lineLabels() As Label = {lblAssumptionsLine1, lblAssumptionsLine2, lblAssumptionsLine3, lblAssumptionsLine4, lblAssumptionsLine5, lblAssumptionsLine6, lblAssumptionsLine7, lblAssumptionsLine8, lblAssumptionsLine9, lblAssumptionsLine10, lblAssumptionsLine11, lblAssumptionsLine12, lblAssumptionsLine13, lblAssumptionsLine14}
+            Dim i As Integer
+            For i = 0 To lineLabels.Length - 1
+                If i < lines.Count Then lineLabels(i).Text = lines(i) Else lineLabels(i).Text = ""
+            Next
+
+            'Factors; lblF and lblDo keep their constants
+            lblAf.Text = "Af = " & .Af
+            lblLf.Text = "Lf = " & .Lf
+            lblNo3N.Text = "No3N = " & .No3N & " PPM"
+            lblDf.Text = "Df = " & .Df
+            lblAt.Text = "At = " & .At
+
+            Select Case desiredTask
+                Case "Required Acreage"
+                    lblFinalResult.Text = "The required acreage for dilution is " & .At & " acres."
+                Case "Nitrate-Nitrogen Concentration"
+                    ' This task does not compute At.
+                    lblAt.Text = ""
+                    lblFinalResult.Text = "The total nitrogen concentration is " & .No3N & " PPM."
+                Case "Maximum Floor Area"
+                    lblFinalResult.Text = "The maximum floor area is " & .MaxFloorArea & " square feet."
+                Case "Maximum Number of People"
+                    lblFinalResult.Text = "The maximum number of people is " & .MaxNumPeople & " people."
+                Case "Maximum Flow"
+                    lblFinalResult.Text = "The maximum flow is " & .MaxFlow & " gallons per day."
+            End Select
+        End With
+
+    End Sub
+
+#End Region
+
 #Region " Handles mnuPrint.Click "
 
     Private Sub mnuPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrint.Click
