@@ -448,13 +448,13 @@ Partial Public Class frmSepticCalculationResult
 #Region " Procedure: OpenEnableDisable "
 
     ''' <summary>
-    ''' The Open item is enabled only when this application's log file exists in c:\sdm\. A log
-    ''' exists only after at least one successful save.
+    ''' The Open item is enabled only when this application's log file exists in the documents
+    ''' folder (DOCLocation in sdm.ini). A log exists only after at least one successful save.
     ''' </summary>
     Private Sub OpenEnableDisable()
         'Enable and disable the open menu option based on if a file exists
         'Capture the return value from the DIR command. If it is "", then the file doesn't exist.
-        Dim return_val As String = Dir("c:\sdm\" & Mid(appnum, 1, 8) & Mid(appnum, 10) & ".txt")
+        Dim return_val As String = Dir(m_strDocPath & Mid(appnum, 1, 8) & Mid(appnum, 10) & ".txt")
         If return_val = "" Then
             mnuOpen.Enabled = False
         Else

@@ -95,7 +95,12 @@ Public Class frmSepticLoadResults
         'Only do this if a file was actually opened
         If (document <> "") Then
 
-            Process.Start(strArray(index))
+            ' Off Windows, Mono's shell execute never reaches the desktop's opener, so it is named.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Process.Start("xdg-open", """" & strArray(index) & """")
+            Else
+                Process.Start(strArray(index))
+            End If
 
             'close the window being used
             Me.Close()

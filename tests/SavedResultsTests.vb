@@ -1,0 +1,142 @@
+Imports System.Drawing.Printing
+Imports System.Text.RegularExpressions
+
+''' <summary>
+''' Save, View Previous Results, Open, Print and Close. DOCLocation in sdm.ini is ./, the folder
+''' the tests run in, so results and logs are written there.
+''' </summary>
+Public Class SavedResultsTests
+    Inherits FormTest
+
+    Private Const AppNumber As String = "20260001.123"
+    Private Const LogFile As String = "./20260001123.txt"
+
+    Public Sub New()
+        For Each saved As String In Directory.GetFiles(".", "*20260001123*.txt")
+            File.Delete(saved)
+        Next
+    End Sub
+
+    Private Function RequiredAcreage(ByVal main As frmSepticMain) As frmSepticCalculationResult
+        TypeInto(main.txtNumberOfPeople, "4")
+        TypeInto(main.txtGallonsPerPerson, "75")
+        Return Calculate(main)
+    End Function
+
+    Private Function SavedFiles() As String()
+        Return Directory.GetFiles(".", "sdm20260001123*.txt")
+    End Function
+
+    <Fact>
+    Public Sub SaveWritesTheResultAndLogsIt()
+        Dim results As frmSepticCalculationResult = RequiredAcreage(NewMainWindow(AppNumber))
+        results.mnuSave.PerformClick()
+
+        Assert.Equal({"File Saved Successfully."}, Messages)
+        Dim saved As String = Path.GetFileName(Assert.Single(SavedFiles()))
+        Assert.Matches("^sdm20260001123" & Format(Today, "MMddyyyy") & "\d{6}ra\.txt$", saved)
+        Dim text As String = File.ReadAllText(saved)
+        For Each part As String In {"Septic Dilution Calculation", "App. Number: 20260001.123", "Septic system type: Standard",
+                                    "Calculations", "At = 3.6", "Final Results", "The required acreage for dilution is 3.6 acres.", "Notes"}
+            Assert.Contains(part, text)
+        Next
+        Assert.Equal({saved}, File.ReadAllLines(LogFile))
+    End Sub
+
+    <Fact>
+    Public Sub SaveWithoutApplicationNumberIsRefused()
+        Dim results As frmSepticCalculationResult = RequiredAcreage(NewMainWindow())
+        Assert.False(results.mnuSave.Enabled)
+        results.mnuSave.PerformClick()
+        Assert.Equal({"Please enter the application number before saving results."}, Messages)
+        Assert.False(File.Exists("./.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub ViewPreviousResultsListsEachSave()
+        Dim main As frmSepticMain = NewMainWindow(AppNumber)
+        Dim first As frmSepticCalculationResult = RequiredAcreage(main)
+        Assert.False(first.mnuOpen.Enabled)
+        first.mnuSave.PerformClick()
+        main.btnMaximumFlow.Checked = True
+        Dim second As frmSepticCalculationResult = Calculate(main)
+        Assert.True(second.mnuOpen.Enabled)
+        second.mnuSave.PerformClick()
+
+        Raise(main.txtAppNumber, "OnKeyUp", New KeyEventArgs(Keys.D3))
+        Assert.True(main.btnResults.Enabled)
+        main.btnResults.PerformClick()
+        Dim fromMain As frmSepticLoadResults = OpenForm(Of frmSepticLoadResults)()
+        second.mnuOpen.PerformClick()
+        Dim fromResults As frmSepticLoadResults = OpenForm(Of frmSepticLoadResults)()
+
+        Assert.NotSame(fromMain, fromResults)
+        For Each list As frmSepticLoadResults In {fromMain, fromResults}
+            Assert.Equal(2, list.lstOpen.Items.Count)
+            Assert.Matches("^" & Format(Today, "MM/dd/yyyy") & " \d\d:\d\d:\d\d Required Acreage$", list.lstOpen.Items(0))
+            Assert.Matches("^" & Format(Today, "MM/dd/yyyy") & " \d\d:\d\d:\d\d Maximum Flow$", list.lstOpen.Items(1))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub OpenStartsTheChosenFileAndClosesTheList()
+        ' The desktop's opener is replaced by a script that notes the file it is given.
+        Dim bin As String = Path.GetFullPath("opener")
+        Directory.CreateDirectory(bin)
+        File.WriteAllText(bin & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" > " & bin & "/opened" & vbLf)
+        Process.Start("chmod", "+x " & bin & "/xdg-open").WaitForExit()
+        File.Delete(bin & "/opened")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+
+        Dim main As frmSepticMain = NewMainWindow(AppNumber)
+        RequiredAcreage(main).mnuSave.PerformClick()
+        Dim list As New frmSepticLoadResults(AppNumber)
+        list.Show()
+        list.lstOpen.SelectedIndex = 0
+        list.btnOpen.PerformClick()
+
+        Assert.True(list.IsDisposed)
+        Dim waited As Integer = 0
+        Do Until File.Exists(bin & "/opened") OrElse waited > 100
+            Threading.Thread.Sleep(50)
+            waited += 1
+        Loop
+        Assert.Equal(Path.GetFileName(Assert.Single(SavedFiles())), Path.GetFileName(File.ReadAllText(bin & "/opened").Trim()))
+    End Sub
+
+    <Fact>
+    Public Sub MissingFilesAreReported()
+        RequiredAcreage(NewMainWindow(AppNumber)).mnuSave.PerformClick()
+        Messages.Clear()
+        Dim list As New frmSepticLoadResults(AppNumber)
+        list.Show()
+        File.Delete(SavedFiles()(0))
+        list.lstOpen.SelectedIndex = 0
+        list.btnOpen.PerformClick()
+        Assert.False(list.IsDisposed)
+        Dim noLog As New frmSepticLoadResults("20269999.999")
+        Assert.Equal(2, Messages.Count)
+        Assert.StartsWith("File does not exist.", Messages(0))
+        Assert.Equal("The file does not exist.", Messages(1))
+    End Sub
+
+    <Fact>
+    Public Sub PrintDrawsOnePage()
+        Dim results As frmSepticCalculationResult = RequiredAcreage(NewMainWindow(AppNumber))
+        Dim preview As New PreviewPrintController
+        results.PrintDocument1.PrintController = preview
+        results.PrintDocument1.Print()
+        Dim page As PreviewPageInfo = Assert.Single(preview.GetPreviewPageInfo())
+        ' The title runs through y = 55 of the page, drawn at 1/100 inch a pixel.
+        Dim drawn As Drawing.Bitmap = page.Image
+        Assert.Contains(Enumerable.Range(200, 400), Function(x) drawn.GetPixel(x, 55).R < 128)
+    End Sub
+
+    <Fact>
+    Public Sub CloseDisposesTheWindow()
+        Dim results As frmSepticCalculationResult = RequiredAcreage(NewMainWindow())
+        results.mnuClose.PerformClick()
+        Assert.True(results.IsDisposed)
+    End Sub
+
+End Class
