@@ -160,7 +160,11 @@ Partial Public Class frmSepticCalculationResult
 #Region " Handles mnuPrintPreview.Click "
 
     Private Sub mnuPrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrintPreview.Click
+        ' Mono's preview dialog leaves its own controller on the document; put the old one back so
+        ' that a later File > Print reaches the printer.
+        Dim oldController As System.Drawing.Printing.PrintController = PrintDocument1.PrintController
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = oldController
     End Sub
 
 #End Region

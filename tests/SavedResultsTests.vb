@@ -133,6 +133,16 @@ Public Class SavedResultsTests
     End Sub
 
     <Fact>
+    Public Sub PrintPreviewLeavesThePrintControllerForPrint()
+        Dim results As frmSepticCalculationResult = RequiredAcreage(NewMainWindow(AppNumber))
+        Dim controller As PrintController = results.PrintDocument1.PrintController
+        ' The preview draws its pages before the dialog helper closes it.
+        AddHandler results.PrintPreviewDialog1.Shown, Sub() results.PrintPreviewDialog1.PrintPreviewControl.Refresh()
+        results.mnuPrintPreview.PerformClick()
+        Assert.Same(controller, results.PrintDocument1.PrintController)
+    End Sub
+
+    <Fact>
     Public Sub CloseDisposesTheWindow()
         Dim results As frmSepticCalculationResult = RequiredAcreage(NewMainWindow())
         results.mnuClose.PerformClick()
