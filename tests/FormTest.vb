@@ -38,6 +38,29 @@ Public MustInherit Class FormTest
         Raise(box, "OnLeave", EventArgs.Empty)
     End Sub
 
+    ''' <summary>
+    ''' Puts a script in place of an outside command, in the folder stand-ins: it notes the first
+    ''' argument it is given, which Given reads back. Returns the script's full path.
+    ''' </summary>
+    Protected Function StandIn(ByVal command As String) As String
+        Dim script As String = Path.GetFullPath("stand-ins/" & command)
+        Directory.CreateDirectory(Path.GetDirectoryName(script))
+        File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & script & ".tmp"" && mv """ & script & ".tmp"" """ & script & ".given""" & vbLf)
+        Process.Start("chmod", "+x """ & script & """").WaitForExit()
+        File.Delete(script & ".given")
+        Return script
+    End Function
+
+    ''' <summary>Waits up to five seconds for the stand-in to run, then gives what it was given.</summary>
+    Protected Function Given(ByVal script As String) As String
+        Dim waited As Integer = 0
+        Do Until File.Exists(script & ".given") OrElse waited > 100
+            Threading.Thread.Sleep(50)
+            waited += 1
+        Loop
+        Return File.ReadAllText(script & ".given").Trim()
+    End Function
+
     Protected Function NewMainWindow(Optional ByVal appNumber As String = "") As frmSepticMain
         Dim main As New frmSepticMain
         main.Show()

@@ -81,12 +81,8 @@ Public Class SavedResultsTests
     <Fact>
     Public Sub OpenStartsTheChosenFileAndClosesTheList()
         ' The desktop's opener is replaced by a script that notes the file it is given.
-        Dim bin As String = Path.GetFullPath("opener")
-        Directory.CreateDirectory(bin)
-        File.WriteAllText(bin & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" > " & bin & "/opened" & vbLf)
-        Process.Start("chmod", "+x " & bin & "/xdg-open").WaitForExit()
-        File.Delete(bin & "/opened")
-        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim opener As String = StandIn("xdg-open")
+        Environment.SetEnvironmentVariable("PATH", Path.GetDirectoryName(opener) & ":" & Environment.GetEnvironmentVariable("PATH"))
 
         Dim main As frmSepticMain = NewMainWindow(AppNumber)
         RequiredAcreage(main).mnuSave.PerformClick()
@@ -96,12 +92,7 @@ Public Class SavedResultsTests
         list.btnOpen.PerformClick()
 
         Assert.True(list.IsDisposed)
-        Dim waited As Integer = 0
-        Do Until File.Exists(bin & "/opened") OrElse waited > 100
-            Threading.Thread.Sleep(50)
-            waited += 1
-        Loop
-        Assert.Equal(Path.GetFileName(Assert.Single(SavedFiles())), Path.GetFileName(File.ReadAllText(bin & "/opened").Trim()))
+        Assert.Equal(Path.GetFileName(Assert.Single(SavedFiles())), Path.GetFileName(Given(opener)))
     End Sub
 
     <Fact>
