@@ -409,7 +409,7 @@ Partial Public Class frmSepticCalculationResult
         '
         'HelpProvider1
         '
-        Me.HelpProvider1.HelpNamespace = "C:\Septic\TabbedSeptic\Net\SepticDilutionModel\SDM Help.chm"
+        Me.HelpProvider1.HelpNamespace = "SDM Help.chm"
         '
         'frmSepticCalculationResult
         '
