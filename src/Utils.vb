@@ -50,9 +50,11 @@ Module Utils
                 If Mid(strInput, short_line, 1) = " " Or short_line = Len(strInput) Then
                     strLine = Mid(strInput, start_point, short_line - start_point + 1)
                 Else
-                    Do While Mid(strInput, short_line, 1) <> " "
+                    ' A stretch that holds no space is broken at the limit.
+                    Do While Mid(strInput, short_line, 1) <> " " And short_line > start_point
                         short_line = short_line - 1
                     Loop
+                    If Mid(strInput, short_line, 1) <> " " Then short_line = start_point + LineLen - 1
                     strLine = Mid(strInput, start_point, short_line - start_point + 1)
                 End If
                 e.Graphics.DrawString(strLine, font, Brushes.Black, x_coord, y_coord)

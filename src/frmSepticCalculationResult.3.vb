@@ -385,8 +385,9 @@ Partial Public Class frmSepticCalculationResult
     ''' <summary>
     ''' Draws one string at x = 10, advancing y_coord ByRef so the caller's next line starts below
     ''' it. Strings over 115 characters are wrapped at the last space on or before each
-    ''' 115-character limit, and continuation lines are indented to x = 40. An empty string draws
-    ''' nothing and leaves y_coord unchanged.
+    ''' 115-character limit (at the limit itself where that stretch holds no space), and
+    ''' continuation lines are indented to x = 40. An empty string draws nothing and leaves y_coord
+    ''' unchanged.
     ''' </summary>
     Private Sub PrintString(ByVal my_e As System.Drawing.Printing.PrintPageEventArgs, ByVal my_font As System.Drawing.Font, ByVal my_string As String, ByRef y_coord As Short)
         'Wrap the string as necessary and print it to the page
@@ -405,10 +406,12 @@ Partial Public Class frmSepticCalculationResult
                 If Mid(my_string, start_space_counter, 1) = " " Or start_space_counter = Len(my_string) Then
                     substring = Mid(my_string, start_printing_counter, (start_space_counter - start_printing_counter) + 1)
                 Else
-                    ' Steps back from the limit to the nearest space so that words are not split.
-                    Do Until Mid(my_string, start_space_counter, 1) = " "
+                    ' Steps back from the limit to the nearest space so that words are not split;
+                    ' a chunk that holds no space is broken at the limit.
+                    Do Until Mid(my_string, start_space_counter, 1) = " " Or start_space_counter = start_printing_counter
                         start_space_counter = start_space_counter - 1
                     Loop
+                    If Mid(my_string, start_space_counter, 1) <> " " Then start_space_counter = start_printing_counter + 114
                     substring = Mid(my_string, start_printing_counter, (start_space_counter - start_printing_counter) + 1)
                 End If
 

@@ -124,6 +124,28 @@ Public Class SavedResultsTests
     End Sub
 
     <Fact>
+    Public Sub PrintBreaksAWordLongerThanTheLine()
+        ' "Number of " and a unit name of 130 letters: the name is broken at the 115-character limit.
+        Dim main As frmSepticMain = NewMainWindow(AppNumber)
+        TypeInto(main.txtUnitType, New String("u"c, 130))
+        TypeInto(main.txtTotalUnits, "2")
+        TypeInto(main.txtGallonsPerUnit, "100")
+        Dim results As frmSepticCalculationResult = Calculate(main)
+        Dim preview As New PreviewPrintController
+        results.PrintDocument1.PrintController = preview
+        results.PrintDocument1.Print()
+        Assert.Single(preview.GetPreviewPageInfo())
+
+        ' Utils.PrintString breaks a 25-letter word at each 10 characters: three lines, 20 apart.
+        Using page As New Drawing.Bitmap(100, 100), graphics As Drawing.Graphics = Drawing.Graphics.FromImage(page)
+            Dim bounds As New Drawing.Rectangle(0, 0, 100, 100)
+            Dim y As Short = 0
+            PrintString(New PrintPageEventArgs(graphics, bounds, bounds, New PageSettings()), New String("w"c, 25), results.Font, 0, y, 10)
+            Assert.Equal(40, y)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PrintPreviewLeavesThePrintControllerForPrint()
         Dim results As frmSepticCalculationResult = RequiredAcreage(NewMainWindow(AppNumber))
         Dim controller As PrintController = results.PrintDocument1.PrintController
