@@ -86,7 +86,7 @@ Public Class frmSepticLoadResults
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
         'gets the selected file for opening
         Dim document As String
-        Dim index As Byte = lstOpen.SelectedIndex
+        Dim index As Integer = lstOpen.SelectedIndex
 
         ' Dir gives an empty string when the file is missing, which stops Process.Start from being
         ' called.
