@@ -209,13 +209,13 @@ Partial Public Class frmSepticCalculationResult
 
         Dim objFileStream As System.IO.FileStream
         Dim objWriter As System.IO.StreamWriter
-        ' FileMode.Create overwrites a file of the same name, so two saves of the same task within
-        ' one second leave only the second.
-        objFileStream = New System.IO.FileStream(m_strDocPath & strFileName, IO.FileMode.Create, IO.FileAccess.Write)
-        objWriter = New System.IO.StreamWriter(objFileStream)
 
         ' A label holding only its prefix means no application number was entered.
         If Not Me.lblAppNumber.Text = "App. Number: " Then
+            ' FileMode.Create overwrites a file of the same name, so two saves of the same task within
+            ' one second leave only the second.
+            objFileStream = New System.IO.FileStream(m_strDocPath & strFileName, IO.FileMode.Create, IO.FileAccess.Write)
+            objWriter = New System.IO.StreamWriter(objFileStream)
 
 
             'Title of page
