@@ -150,6 +150,11 @@ Partial Public Class frmSepticCalculationResult
         Dim rectF As New RectangleF(13, 960, 780, 100)
         e.Graphics.DrawString(Me.lblNotes.Text, printfontFootnote, Brushes.Black, rectF)
 
+        ' The fonts and the pen are made anew for each page, so each page lets them go.
+        For Each drawingTool As IDisposable In New IDisposable() {printfontTitle, printfontHeading, printfont, printfontFootnote, printfontBold, DefaultPen}
+            drawingTool.Dispose()
+        Next
+
         ' The whole result always fits on one page.
         e.HasMorePages = False
 
