@@ -733,7 +733,7 @@ Partial Public Class frmSepticMain
         'btnMaximumNumberOfPeople
         '
         Me.btnMaximumNumberOfPeople.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.HelpProvider1.SetHelpKeyword(Me.btnMaximumNumberOfPeople, "Maximum Floor Area Requirements")
+        Me.HelpProvider1.SetHelpKeyword(Me.btnMaximumNumberOfPeople, "Maximum Number of People Requirements")
         Me.HelpProvider1.SetHelpNavigator(Me.btnMaximumNumberOfPeople, System.Windows.Forms.HelpNavigator.KeywordIndex)
         Me.btnMaximumNumberOfPeople.Location = New System.Drawing.Point(424, 16)
         Me.btnMaximumNumberOfPeople.Name = "btnMaximumNumberOfPeople"
@@ -926,7 +926,7 @@ Partial Public Class frmSepticMain
         '
         'btnNewCalc
         '
-        Me.HelpProvider1.SetHelpKeyword(Me.btnNewCalc, "View Previous Results...")
+        Me.HelpProvider1.SetHelpKeyword(Me.btnNewCalc, "Begin New Calculation...")
         Me.HelpProvider1.SetHelpNavigator(Me.btnNewCalc, System.Windows.Forms.HelpNavigator.KeywordIndex)
         Me.btnNewCalc.Location = New System.Drawing.Point(224, 424)
         Me.btnNewCalc.Name = "btnNewCalc"

@@ -45,7 +45,7 @@ Public Class HelpTests
         Loop
         Dim keywords As List(Of String) = controls.Select(Function(ctl) main.HelpProvider1.GetHelpKeyword(ctl)).Where(Function(keyword) keyword <> "").Distinct().ToList()
 
-        Assert.Equal(24, keywords.Count)
+        Assert.Equal(26, keywords.Count)
         ' The index's source, from tests/bin/Debug/net48.
         Dim index As String = File.ReadAllText("../../../../src/help/sdm.hhk")
         For Each keyword As String In keywords
