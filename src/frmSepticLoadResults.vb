@@ -123,21 +123,20 @@ Public Class frmSepticLoadResults
     End Sub
 
     Public Function DesiredTask(ByVal filename As String) As String
-        Dim letters As String = filename
-        Dim result As String
+        Dim taskCode As String
         Dim taskName As String
 
         ' An unmatched code returns Nothing, so the list entry shows only the date and time.
-        result = Mid(letters, 29, 2)
-        If result = "ra" Then
+        taskCode = Mid(filename, 29, 2)
+        If taskCode = "ra" Then
             taskName = "Required Acreage"
-        ElseIf result = "nc" Then
+        ElseIf taskCode = "nc" Then
             taskName = "Nitrate-Nitrogen Concentration"
-        ElseIf result = "fa" Then
+        ElseIf taskCode = "fa" Then
             taskName = "Maximum Floor Area"
-        ElseIf result = "mp" Then
+        ElseIf taskCode = "mp" Then
             taskName = "Maximum Number of People"
-        ElseIf result = "mf" Then
+        ElseIf taskCode = "mf" Then
             taskName = "Maximum Flow"
         Else
 
