@@ -35,7 +35,7 @@ Public Class frmSepticLoadResults
     Private m_strINIFile As String
     Private m_strDocPath As String
     Private appNum As String
-    Private strArray As New ArrayList
+    Private filePaths As New ArrayList
 
 #Region "Api Declarations"
 
@@ -90,16 +90,16 @@ Public Class frmSepticLoadResults
 
         ' Dir gives an empty string when the file is missing, which stops Process.Start from being
         ' called.
-        document = Dir(strArray(index))
+        document = Dir(filePaths(index))
 
         'Only do this if a file was actually opened
         If (document <> "") Then
 
             ' Off Windows, Mono's shell execute never reaches the desktop's opener, so it is named.
             If Environment.OSVersion.Platform = PlatformID.Unix Then
-                Process.Start("xdg-open", """" & strArray(index) & """")
+                Process.Start("xdg-open", """" & filePaths(index) & """")
             Else
-                Process.Start(strArray(index))
+                Process.Start(filePaths(index))
             End If
 
             'close the window being used
@@ -167,7 +167,7 @@ Public Class frmSepticLoadResults
                 lstOpen.Items.Add(Mid(l, 15, 2) & "/" & Mid(l, 17, 2) & "/" & Mid(l, 19, 4) & " " & Mid(l, 23, 2) & ":" & Mid(l, 25, 2) & ":" & Mid(l, 27, 2) & " " & DesiredTask(l))
                 ' This list is kept parallel with the list box, because btnOpen reads both by the
                 ' same index.
-                strArray.Add(m_strDocPath & l)
+                filePaths.Add(m_strDocPath & l)
             End While
 
             f.Close()
