@@ -311,21 +311,21 @@ Partial Public Class frmSepticCalculationResult
 
 
             'Write this file name to the log file
-            Dim strFileName2 As String = m_strDocPath & Mid(Me.lblAppNumber.Text, 14, 8) & Mid(Me.lblAppNumber.Text, 23) & ".txt"
+            Dim strLogFileName As String = m_strDocPath & Mid(Me.lblAppNumber.Text, 14, 8) & Mid(Me.lblAppNumber.Text, 23) & ".txt"
 
-            Dim objFileStream2 As System.IO.FileStream
-            Dim objWriter2 As System.IO.StreamWriter
+            Dim objLogFileStream As System.IO.FileStream
+            Dim objLogWriter As System.IO.StreamWriter
             ' Append creates the log if it is missing and keeps earlier entries. Each save adds
             ' one line holding the result file name without its folder.
-            objFileStream2 = New System.IO.FileStream(strFileName2, IO.FileMode.Append, IO.FileAccess.Write)
-            objWriter2 = New System.IO.StreamWriter(objFileStream2)
-            objWriter2.BaseStream.Seek(0, IO.SeekOrigin.End)
+            objLogFileStream = New System.IO.FileStream(strLogFileName, IO.FileMode.Append, IO.FileAccess.Write)
+            objLogWriter = New System.IO.StreamWriter(objLogFileStream)
+            objLogWriter.BaseStream.Seek(0, IO.SeekOrigin.End)
 
             'Convert variable to text and write it to file
-            objWriter2.WriteLine(strFileName)
+            objLogWriter.WriteLine(strFileName)
 
             'Close file
-            objWriter2.Close()
+            objLogWriter.Close()
 
             MessageBox.Show("File Saved Successfully.", "Save Successful", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
